@@ -1494,6 +1494,426 @@ Partial Public Class Form1
 
     Private components As System.ComponentModel.IContainer
 
+    'NOTE: The following procedure is required by the Windows Form Designer
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim ChartArea1 As System.Windows.Forms.DataVisualization.Charting.ChartArea = New System.Windows.Forms.DataVisualization.Charting.ChartArea()
+        Dim Legend1 As System.Windows.Forms.DataVisualization.Charting.Legend = New System.Windows.Forms.DataVisualization.Charting.Legend()
+        Dim ChartArea2 As System.Windows.Forms.DataVisualization.Charting.ChartArea = New System.Windows.Forms.DataVisualization.Charting.ChartArea()
+        Dim Legend2 As System.Windows.Forms.DataVisualization.Charting.Legend = New System.Windows.Forms.DataVisualization.Charting.Legend()
+        Dim ChartArea3 As System.Windows.Forms.DataVisualization.Charting.ChartArea = New System.Windows.Forms.DataVisualization.Charting.ChartArea()
+        Dim Legend3 As System.Windows.Forms.DataVisualization.Charting.Legend = New System.Windows.Forms.DataVisualization.Charting.Legend()
+        Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
+        Me.OpenADIFToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.CheckBox1 = New System.Windows.Forms.CheckBox()
+        Me.ComboBox2 = New System.Windows.Forms.ComboBox()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+        Me.DataGridView2 = New System.Windows.Forms.DataGridView()
+        Me.DataGridView3 = New System.Windows.Forms.DataGridView()
+        Me.DataGridView4 = New System.Windows.Forms.DataGridView()
+        Me.TextBox1 = New System.Windows.Forms.TextBox()
+        Me.TextBox2 = New System.Windows.Forms.TextBox()
+        Me.TextBox5 = New System.Windows.Forms.TextBox()
+        Me.Chart1 = New System.Windows.Forms.DataVisualization.Charting.Chart()
+        Me.Chart2 = New System.Windows.Forms.DataVisualization.Charting.Chart()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.ComboBox3 = New System.Windows.Forms.ComboBox()
+        Me.Chart3 = New System.Windows.Forms.DataVisualization.Charting.Chart()
+        Me.Column1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column3 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column4 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column5 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column6 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column7 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column8 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column9 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column10 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column11 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column12 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column13 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column14 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column15 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column16 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column17 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column18 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column19 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column20 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column21 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column22 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column23 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column24 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column25 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column26 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column27 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column28 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column29 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column30 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column31 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column32 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column33 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column34 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column35 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column36 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column37 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column38 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column39 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column40 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column41 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column42 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column43 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column44 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column45 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column46 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column47 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column48 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column49 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column50 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column51 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column52 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.MenuStrip1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'MenuStrip1
+        '
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenADIFToolStripMenuItem})
+        Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.MenuStrip1.Name = "MenuStrip1"
+        Me.MenuStrip1.Size = New System.Drawing.Size(1300, 24)
+        '
+        'OpenADIFToolStripMenuItem
+        '
+        Me.OpenADIFToolStripMenuItem.Name = "OpenADIFToolStripMenuItem"
+        Me.OpenADIFToolStripMenuItem.Size = New System.Drawing.Size(80, 20)
+        Me.OpenADIFToolStripMenuItem.Text = "Open ADIF"
+        '
+        'OpenFileDialog1
+        '
+        Me.OpenFileDialog1.Filter = "ADIF files (*.adi;*.adif)|*.adi;*.adif|All files (*.*)|*.*"
+        '
+        'Timer1
+        '
+        Me.Timer1.Interval = 100
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(12, 30)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Text = ""
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(12, 50)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Text = "QSO worked"
+        '
+        'DataGridView1
+        '
+        Me.DataGridView1.AllowUserToAddRows = False
+        Me.DataGridView1.AllowUserToDeleteRows = False
+        Me.DataGridView1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.Column2, Me.Column3, Me.Column4, Me.Column5, Me.Column6, Me.Column7, Me.Column8, Me.Column9, Me.Column10, Me.Column11, Me.Column12, Me.Column13})
+        Me.DataGridView1.Location = New System.Drawing.Point(12, 70)
+        Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.ReadOnly = True
+        Me.DataGridView1.RowHeadersVisible = False
+        Me.DataGridView1.Size = New System.Drawing.Size(860, 224)
+        Me.Column1.HeaderText = "Mode"
+        Me.Column1.Name = "Column1"
+        Me.Column2.HeaderText = "160m"
+        Me.Column2.Name = "Column2"
+        Me.Column3.HeaderText = "80m"
+        Me.Column3.Name = "Column3"
+        Me.Column4.HeaderText = "40m"
+        Me.Column4.Name = "Column4"
+        Me.Column5.HeaderText = "30m"
+        Me.Column5.Name = "Column5"
+        Me.Column6.HeaderText = "20m"
+        Me.Column6.Name = "Column6"
+        Me.Column7.HeaderText = "17m"
+        Me.Column7.Name = "Column7"
+        Me.Column8.HeaderText = "15m"
+        Me.Column8.Name = "Column8"
+        Me.Column9.HeaderText = "12m"
+        Me.Column9.Name = "Column9"
+        Me.Column10.HeaderText = "10m"
+        Me.Column10.Name = "Column10"
+        Me.Column11.HeaderText = "6m"
+        Me.Column11.Name = "Column11"
+        Me.Column12.HeaderText = "+Band"
+        Me.Column12.Name = "Column12"
+        Me.Column13.HeaderText = "Total"
+        Me.Column13.Name = "Column13"
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(12, 300)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Text = ""
+        '
+        'Label8
+        '
+        Me.Label8.AutoSize = True
+        Me.Label8.Location = New System.Drawing.Point(12, 320)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Text = ""
+        '
+        'CheckBox1
+        '
+        Me.CheckBox1.AutoSize = True
+        Me.CheckBox1.Location = New System.Drawing.Point(12, 343)
+        Me.CheckBox1.Name = "CheckBox1"
+        Me.CheckBox1.Text = "Select year"
+        '
+        'ComboBox2
+        '
+        Me.ComboBox2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox2.Location = New System.Drawing.Point(110, 341)
+        Me.ComboBox2.Name = "ComboBox2"
+        Me.ComboBox2.Size = New System.Drawing.Size(80, 21)
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.Location = New System.Drawing.Point(210, 345)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Text = "Award with Mode: "
+        '
+        'ComboBox1
+        '
+        Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox1.Location = New System.Drawing.Point(370, 341)
+        Me.ComboBox1.Name = "ComboBox1"
+        Me.ComboBox1.Size = New System.Drawing.Size(80, 21)
+        '
+        'DataGridView2
+        '
+        Me.DataGridView2.AllowUserToAddRows = False
+        Me.DataGridView2.AllowUserToDeleteRows = False
+        Me.DataGridView2.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.DataGridView2.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column14, Me.Column15, Me.Column16, Me.Column17, Me.Column18, Me.Column19, Me.Column20, Me.Column21, Me.Column22, Me.Column23, Me.Column24, Me.Column25, Me.Column26})
+        Me.DataGridView2.Location = New System.Drawing.Point(12, 370)
+        Me.DataGridView2.Name = "DataGridView2"
+        Me.DataGridView2.ReadOnly = True
+        Me.DataGridView2.RowHeadersVisible = False
+        Me.DataGridView2.Size = New System.Drawing.Size(860, 94)
+        Me.Column14.HeaderText = "DXCC"
+        Me.Column14.Name = "Column14"
+        Me.Column15.HeaderText = "160m"
+        Me.Column15.Name = "Column15"
+        Me.Column16.HeaderText = "80m"
+        Me.Column16.Name = "Column16"
+        Me.Column17.HeaderText = "40m"
+        Me.Column17.Name = "Column17"
+        Me.Column18.HeaderText = "30m"
+        Me.Column18.Name = "Column18"
+        Me.Column19.HeaderText = "20m"
+        Me.Column19.Name = "Column19"
+        Me.Column20.HeaderText = "17m"
+        Me.Column20.Name = "Column20"
+        Me.Column21.HeaderText = "15m"
+        Me.Column21.Name = "Column21"
+        Me.Column22.HeaderText = "12m"
+        Me.Column22.Name = "Column22"
+        Me.Column23.HeaderText = "10m"
+        Me.Column23.Name = "Column23"
+        Me.Column24.HeaderText = "6m"
+        Me.Column24.Name = "Column24"
+        Me.Column25.HeaderText = "+Band"
+        Me.Column25.Name = "Column25"
+        Me.Column26.HeaderText = "Total"
+        Me.Column26.Name = "Column26"
+        '
+        'DataGridView3
+        '
+        Me.DataGridView3.AllowUserToAddRows = False
+        Me.DataGridView3.AllowUserToDeleteRows = False
+        Me.DataGridView3.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.DataGridView3.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column27, Me.Column28, Me.Column29, Me.Column30, Me.Column31, Me.Column32, Me.Column33, Me.Column34, Me.Column35, Me.Column36, Me.Column37, Me.Column38, Me.Column39})
+        Me.DataGridView3.Location = New System.Drawing.Point(12, 470)
+        Me.DataGridView3.Name = "DataGridView3"
+        Me.DataGridView3.ReadOnly = True
+        Me.DataGridView3.RowHeadersVisible = False
+        Me.DataGridView3.Size = New System.Drawing.Size(860, 94)
+        Me.Column27.HeaderText = "WAZ"
+        Me.Column27.Name = "Column27"
+        Me.Column28.HeaderText = "160m"
+        Me.Column28.Name = "Column28"
+        Me.Column29.HeaderText = "80m"
+        Me.Column29.Name = "Column29"
+        Me.Column30.HeaderText = "40m"
+        Me.Column30.Name = "Column30"
+        Me.Column31.HeaderText = "30m"
+        Me.Column31.Name = "Column31"
+        Me.Column32.HeaderText = "20m"
+        Me.Column32.Name = "Column32"
+        Me.Column33.HeaderText = "17m"
+        Me.Column33.Name = "Column33"
+        Me.Column34.HeaderText = "15m"
+        Me.Column34.Name = "Column34"
+        Me.Column35.HeaderText = "12m"
+        Me.Column35.Name = "Column35"
+        Me.Column36.HeaderText = "10m"
+        Me.Column36.Name = "Column36"
+        Me.Column37.HeaderText = "6m"
+        Me.Column37.Name = "Column37"
+        Me.Column38.HeaderText = "+Band"
+        Me.Column38.Name = "Column38"
+        Me.Column39.HeaderText = "Total"
+        Me.Column39.Name = "Column39"
+        '
+        'DataGridView4
+        '
+        Me.DataGridView4.AllowUserToAddRows = False
+        Me.DataGridView4.AllowUserToDeleteRows = False
+        Me.DataGridView4.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.DataGridView4.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column40, Me.Column41, Me.Column42, Me.Column43, Me.Column44, Me.Column45, Me.Column46, Me.Column47, Me.Column48, Me.Column49, Me.Column50, Me.Column51, Me.Column52})
+        Me.DataGridView4.Location = New System.Drawing.Point(12, 570)
+        Me.DataGridView4.Name = "DataGridView4"
+        Me.DataGridView4.ReadOnly = True
+        Me.DataGridView4.RowHeadersVisible = False
+        Me.DataGridView4.Size = New System.Drawing.Size(860, 94)
+        Me.Column40.HeaderText = "WAS"
+        Me.Column40.Name = "Column40"
+        Me.Column41.HeaderText = "160m"
+        Me.Column41.Name = "Column41"
+        Me.Column42.HeaderText = "80m"
+        Me.Column42.Name = "Column42"
+        Me.Column43.HeaderText = "40m"
+        Me.Column43.Name = "Column43"
+        Me.Column44.HeaderText = "30m"
+        Me.Column44.Name = "Column44"
+        Me.Column45.HeaderText = "20m"
+        Me.Column45.Name = "Column45"
+        Me.Column46.HeaderText = "17m"
+        Me.Column46.Name = "Column46"
+        Me.Column47.HeaderText = "15m"
+        Me.Column47.Name = "Column47"
+        Me.Column48.HeaderText = "12m"
+        Me.Column48.Name = "Column48"
+        Me.Column49.HeaderText = "10m"
+        Me.Column49.Name = "Column49"
+        Me.Column50.HeaderText = "6m"
+        Me.Column50.Name = "Column50"
+        Me.Column51.HeaderText = "+Band"
+        Me.Column51.Name = "Column51"
+        Me.Column52.HeaderText = "Total"
+        Me.Column52.Name = "Column52"
+        '
+        'TextBox1
+        '
+        Me.TextBox1.Location = New System.Drawing.Point(12, 672)
+        Me.TextBox1.Name = "TextBox1"
+        Me.TextBox1.Size = New System.Drawing.Size(560, 20)
+        '
+        'TextBox2
+        '
+        Me.TextBox2.Location = New System.Drawing.Point(580, 672)
+        Me.TextBox2.Name = "TextBox2"
+        Me.TextBox2.Size = New System.Drawing.Size(200, 20)
+        '
+        'TextBox5
+        '
+        Me.TextBox5.Location = New System.Drawing.Point(790, 672)
+        Me.TextBox5.Name = "TextBox5"
+        Me.TextBox5.Size = New System.Drawing.Size(82, 20)
+        '
+        'Chart1
+        '
+        ChartArea1.Name = "ChartArea1"
+        Me.Chart1.ChartAreas.Add(ChartArea1)
+        Legend1.Name = "Legend1"
+        Me.Chart1.Legends.Add(Legend1)
+        Me.Chart1.Location = New System.Drawing.Point(890, 30)
+        Me.Chart1.Name = "Chart1"
+        Me.Chart1.Size = New System.Drawing.Size(398, 190)
+        Me.Chart1.Text = "Chart1"
+        '
+        'Chart2
+        '
+        ChartArea2.Name = "ChartArea2"
+        Me.Chart2.ChartAreas.Add(ChartArea2)
+        Legend2.Name = "Legend2"
+        Me.Chart2.Legends.Add(Legend2)
+        Me.Chart2.Location = New System.Drawing.Point(890, 226)
+        Me.Chart2.Name = "Chart2"
+        Me.Chart2.Size = New System.Drawing.Size(398, 190)
+        Me.Chart2.Text = "Chart2"
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(890, 425)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Text = "Award chart"
+        '
+        'ComboBox3
+        '
+        Me.ComboBox3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox3.Location = New System.Drawing.Point(1040, 421)
+        Me.ComboBox3.Name = "ComboBox3"
+        Me.ComboBox3.Size = New System.Drawing.Size(80, 21)
+        '
+        'Chart3
+        '
+        ChartArea3.Name = "ChartArea3"
+        Me.Chart3.ChartAreas.Add(ChartArea3)
+        Legend3.Name = "Legend3"
+        Me.Chart3.Legends.Add(Legend3)
+        Me.Chart3.Location = New System.Drawing.Point(890, 450)
+        Me.Chart3.Name = "Chart3"
+        Me.Chart3.Size = New System.Drawing.Size(398, 242)
+        Me.Chart3.Text = "Chart3"
+        '
+        'Form1
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1300, 704)
+        Me.Controls.Add(Me.Chart3)
+        Me.Controls.Add(Me.ComboBox3)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.Chart2)
+        Me.Controls.Add(Me.Chart1)
+        Me.Controls.Add(Me.TextBox5)
+        Me.Controls.Add(Me.TextBox2)
+        Me.Controls.Add(Me.TextBox1)
+        Me.Controls.Add(Me.DataGridView4)
+        Me.Controls.Add(Me.DataGridView3)
+        Me.Controls.Add(Me.DataGridView2)
+        Me.Controls.Add(Me.ComboBox1)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.ComboBox2)
+        Me.Controls.Add(Me.CheckBox1)
+        Me.Controls.Add(Me.Label8)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.DataGridView1)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.MenuStrip1)
+        Me.MainMenuStrip = Me.MenuStrip1
+        Me.Name = "Form1"
+        Me.Text = "Form1"
+        Me.MenuStrip1.ResumeLayout(False)
+        Me.MenuStrip1.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+
     ''' <summary>
     ''' Because these controls are declared WithEvents, Handles clauses attach to them. Assigning a
     ''' new object to one of these fields moves those handlers to the new object.
