@@ -1814,21 +1814,27 @@ Partial Public Class Form1
         '
         'TextBox1
         '
+        Me.TextBox1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Global.SummaryBandMode.My.MySettings.Default, "FileADIF", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.TextBox1.Location = New System.Drawing.Point(12, 672)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(560, 20)
+        Me.TextBox1.Text = Global.SummaryBandMode.My.MySettings.Default.FileADIF
         '
         'TextBox2
         '
+        Me.TextBox2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Global.SummaryBandMode.My.MySettings.Default, "FileTitle", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.TextBox2.Location = New System.Drawing.Point(580, 672)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(200, 20)
+        Me.TextBox2.Text = Global.SummaryBandMode.My.MySettings.Default.FileTitle
         '
         'TextBox5
         '
+        Me.TextBox5.DataBindings.Add(New System.Windows.Forms.Binding("Text", Global.SummaryBandMode.My.MySettings.Default, "Mode", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.TextBox5.Location = New System.Drawing.Point(790, 672)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(82, 20)
+        Me.TextBox5.Text = Global.SummaryBandMode.My.MySettings.Default.Mode
         '
         'Chart1
         '

@@ -22,20 +22,28 @@ Module FormDriver
         Return path
     End Function
 
+    ''' <summary>
+    ''' A new Form1, shown, its log read. logPath is stored as the program stores it, with no mode;
+    ''' Nothing keeps the stored settings.
+    ''' </summary>
     Function Open(logPath As String, Optional answer As Action(Of Form) = Nothing) As Form1
+        If logPath IsNot Nothing Then
+            Dim settings = Global.SummaryBandMode.My.MySettings.Default
+            settings.FileADIF = logPath
+            settings.FileTitle = Path.GetFileName(logPath)
+            settings.Mode = ""
+        End If
         Dim form As New Form1()
-        form.TextBox1.Text = logPath
-        form.TextBox2.Text = Path.GetFileName(logPath)
         ' Closes each window that the form opens over itself (the file dialog, a message), once
-        ' answer has seen it.
+        ' answer, if given, has seen it.
         Dim closer As New Timer With {.Interval = 100}
         AddHandler closer.Tick, Sub()
                                     For Each modal In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList()
-                                        answer(modal)
+                                        answer?.Invoke(modal)
                                         modal.Close()
                                     Next
                                 End Sub
-        closer.Enabled = answer IsNot Nothing
+        closer.Start()
         form.Show()
         PumpWhile(Function() form.Timer1.Enabled)
         closer.Dispose()
