@@ -85,7 +85,7 @@ Partial Public Class Form1
         Chart3.Series(0).Item("DrawingStyle") = "Cylinder"
         Chart3.Series(1).Item("DrawingStyle") = "Cylinder"
 
-        Chart2.DataBind()
+        Chart3.DataBind()
 
     End Sub
 

@@ -106,4 +106,20 @@ Public Class MainWindowTests
         Assert.Equal("+Band", form.Chart2.Series(10).Name)
     End Sub
 
+    <Fact>
+    Sub AwardChartShowsTheChosenAwardsConfirmedAndNotConfirmedCounts()
+        form = Open(SampleLog)
+        Dim values = Function(name As String) form.Chart3.Series(name).Points.Select(Function(p) p.YValues(0))
+
+        Assert.Equal("Award chart All time", form.Label4.Text)
+        Assert.Equal({0.0, 0, 1, 0, 2, 0, 0, 0, 0, 0, 0, 2}, values("Cfmd"))
+        Assert.Equal({0.0, 0, 0, 0, 0, 0, 1, 0, 1, 0, 1, 3}, values("Not cfmd"))
+        Assert.Equal("All Band", form.Chart3.Series(0).Points.Last().AxisLabel)
+
+        Commit(form.ComboBox3, "WAZ")
+
+        Assert.Equal({0.0, 0, 1, 0, 2, 0, 0, 0, 0, 0, 0, 2}, values("Cfmd"))
+        Assert.Equal({0.0, 0, 0, 0, 0, 0, 1, 0, 1, 0, 1, 2}, values("Not cfmd"))
+    End Sub
+
 End Class
