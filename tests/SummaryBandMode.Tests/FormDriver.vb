@@ -75,3 +75,15 @@ Module FormDriver
     End Function
 
 End Module
+
+''' <summary>A test of one Form1, disposed after the test.</summary>
+Public MustInherit Class FormTest
+    Implements IDisposable
+
+    Protected form As Form1
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        form?.Dispose()
+    End Sub
+
+End Class

@@ -1,6 +1,6 @@
 ''' <summary>The jobs of the main window, each through Form1 as the program builds it.</summary>
 Public Class MainWindowTests
-    Implements IDisposable
+    Inherits FormTest
 
     Private Shared ReadOnly SampleLog As String = WriteLog(
         Qso("20250105", "20m", "CW", "291", "5", Field("STATE", "NY"), "<QSL_RCVD:1>Y"),
@@ -9,12 +9,6 @@ Public Class MainWindowTests
         Qso("20260405", "20m", "PSK", "223", "14", Field("SUBMODE", "PSK31"), "<QSL_RCVD:1>Y"),
         Qso("20260506", "2m", "SSB", "230", "14"),
         Qso("20260607", "10m", "FM", "150", "30"))
-
-    Private form As Form1
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        form?.Dispose()
-    End Sub
 
     <Fact>
     Sub StartWithNoStoredLogReadsTheLogPickedInTheFileDialog()

@@ -1,12 +1,6 @@
 ''' <summary>My.Settings keeps the log and the chosen mode from one start to the next.</summary>
 Public Class SettingsTests
-    Implements IDisposable
-
-    Private form As Form1
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        form?.Dispose()
-    End Sub
+    Inherits FormTest
 
     <Fact>
     Sub StoredLogIsReadWithoutTheDialogAndTheCommittedModeIsStored()
