@@ -1,8 +1,8 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Drives Form1 the way the program does: a new form, the log path in TextBox1 before Show, and
-''' the form's own timer reading the log while messages are pumped.
+''' Drives Form1 the way the program does: a new form started on the stored settings, and the
+''' form's own timer reading the log while messages are pumped.
 ''' </summary>
 Module FormDriver
 
@@ -45,7 +45,11 @@ Module FormDriver
                                 End Sub
         closer.Start()
         form.Show()
-        PumpWhile(Function() form.Timer1.Enabled)
+        Dim deadline = DateTime.Now.AddSeconds(20)
+        While form.Timer1.Enabled AndAlso DateTime.Now < deadline
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
         closer.Dispose()
         Return form
     End Function
@@ -54,14 +58,6 @@ Module FormDriver
     Function MessageText(box As Form) As String
         Return CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
     End Function
-
-    Sub PumpWhile(busy As Func(Of Boolean))
-        Dim deadline = DateTime.Now.AddSeconds(20)
-        While busy() AndAlso DateTime.Now < deadline
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        End While
-    End Sub
 
     ''' <summary>Chooses an item as the user does: the selection, then SelectionChangeCommitted.</summary>
     Sub Commit(box As ComboBox, text As String)
