@@ -120,6 +120,7 @@ Partial Public Class Form1
                 numDXCCTotalAll = numDXCCTotalAll + 1
             End If
 
+            strWAZ = ""
             posWAZ = InStr(strLine, "<CQZ:")  'WAZ
             If posWAZ <> 0 Then
                 ' A one-digit zone is padded to two characters, so "<CQZ:1>5" gives "05" and
@@ -134,7 +135,7 @@ Partial Public Class Form1
                 End If
             End If
 
-            If InStr(tempWAZTotalAll, strWAZ) = 0 Then 'WAZ Worked
+            If strWAZ <> "" And InStr(tempWAZTotalAll, strWAZ) = 0 Then 'WAZ Worked
                 tempWAZTotalAll = tempWAZTotalAll & strWAZ & vbNewLine
                 numWAZTotalAll = numWAZTotalAll + 1
             End If
@@ -145,7 +146,7 @@ Partial Public Class Form1
                     tempDXCCcfdTotalAll = tempDXCCcfdTotalAll & strDXCC & vbNewLine
                     numDXCCcfdTotalAll = numDXCCcfdTotalAll + 1
                 End If
-                If InStr(tempWAZcfdTotalAll, strWAZ) = 0 Then  'WAZ Confirmed
+                If strWAZ <> "" And InStr(tempWAZcfdTotalAll, strWAZ) = 0 Then  'WAZ Confirmed
                     tempWAZcfdTotalAll = tempWAZcfdTotalAll & strWAZ & vbNewLine
                     numWAZcfdTotalAll = numWAZcfdTotalAll + 1
                 End If
@@ -155,6 +156,7 @@ Partial Public Class Form1
             ' Else branch, so the band blocks below skip WAS for that record.
             If strDXCC = "006" Or strDXCC = "110" Or strDXCC = "291" Then
                 'WAS
+                strWAS = ""
                 posWAS = InStr(strLine, "<STATE:2>")
                 If posWAS <> 0 Then
                     strWAS = Mid(strLine, posWAS + 9, 2)
@@ -237,13 +239,13 @@ Partial Public Class Form1
                         End If
                     End If
 
-                    If InStr(tempWAZ160All, strWAZ) = 0 Then 'WAZ worked on 160m
+                    If strWAZ <> "" And InStr(tempWAZ160All, strWAZ) = 0 Then 'WAZ worked on 160m
                         tempWAZ160All = tempWAZ160All & strWAZ & vbNewLine
                         numWAZ160All = numWAZ160All + 1
                     End If
 
                     If posQSL <> 0 Or posLOTW <> 0 Then 'WAZ confirmed on 160m
-                        If InStr(tempWAZcfd160All, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZcfd160All, strWAZ) = 0 Then
                             tempWAZcfd160All = tempWAZcfd160All & strWAZ & vbNewLine
                             numWAZcfd160All = numWAZcfd160All + 1
                         End If
@@ -274,13 +276,13 @@ Partial Public Class Form1
                         End If
                     End If
 
-                    If InStr(tempWAZ80All, strWAZ) = 0 Then 'WAZ worked on 80m
+                    If strWAZ <> "" And InStr(tempWAZ80All, strWAZ) = 0 Then 'WAZ worked on 80m
                         tempWAZ80All = tempWAZ80All & strWAZ & vbNewLine
                         numWAZ80All = numWAZ80All + 1
                     End If
 
                     If posQSL <> 0 Or posLOTW <> 0 Then 'WAZ confirmed on 80m
-                        If InStr(tempWAZcfd80All, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZcfd80All, strWAZ) = 0 Then
                             tempWAZcfd80All = tempWAZcfd80All & strWAZ & vbNewLine
                             numWAZcfd80All = numWAZcfd80All + 1
                         End If
@@ -310,13 +312,13 @@ Partial Public Class Form1
                         End If
                     End If
 
-                    If InStr(tempWAZ40All, strWAZ) = 0 Then 'WAZ worked on 40m
+                    If strWAZ <> "" And InStr(tempWAZ40All, strWAZ) = 0 Then 'WAZ worked on 40m
                         tempWAZ40All = tempWAZ40All & strWAZ & vbNewLine
                         numWAZ40All = numWAZ40All + 1
                     End If
 
                     If posQSL <> 0 Or posLOTW <> 0 Then 'WAZ confirmed on 40m
-                        If InStr(tempWAZcfd40All, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZcfd40All, strWAZ) = 0 Then
                             tempWAZcfd40All = tempWAZcfd40All & strWAZ & vbNewLine
                             numWAZcfd40All = numWAZcfd40All + 1
                         End If
@@ -346,13 +348,13 @@ Partial Public Class Form1
                         End If
                     End If
 
-                    If InStr(tempWAZ30All, strWAZ) = 0 Then 'WAZ worked on 30m
+                    If strWAZ <> "" And InStr(tempWAZ30All, strWAZ) = 0 Then 'WAZ worked on 30m
                         tempWAZ30All = tempWAZ30All & strWAZ & vbNewLine
                         numWAZ30All = numWAZ30All + 1
                     End If
 
                     If posQSL <> 0 Or posLOTW <> 0 Then 'WAZ confirmed on 30m
-                        If InStr(tempWAZcfd30All, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZcfd30All, strWAZ) = 0 Then
                             tempWAZcfd30All = tempWAZcfd30All & strWAZ & vbNewLine
                             numWAZcfd30All = numWAZcfd30All + 1
                         End If
@@ -382,13 +384,13 @@ Partial Public Class Form1
                         End If
                     End If
 
-                    If InStr(tempWAZ20All, strWAZ) = 0 Then 'WAZ worked on 20m
+                    If strWAZ <> "" And InStr(tempWAZ20All, strWAZ) = 0 Then 'WAZ worked on 20m
                         tempWAZ20All = tempWAZ20All & strWAZ & vbNewLine
                         numWAZ20All = numWAZ20All + 1
                     End If
 
                     If posQSL <> 0 Or posLOTW <> 0 Then 'WAZ confirmed on 20m
-                        If InStr(tempWAZcfd20All, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZcfd20All, strWAZ) = 0 Then
                             tempWAZcfd20All = tempWAZcfd20All & strWAZ & vbNewLine
                             numWAZcfd20All = numWAZcfd20All + 1
                         End If
@@ -419,13 +421,13 @@ Partial Public Class Form1
                         End If
                     End If
 
-                    If InStr(tempWAZ17All, strWAZ) = 0 Then 'WAZ worked on 17m
+                    If strWAZ <> "" And InStr(tempWAZ17All, strWAZ) = 0 Then 'WAZ worked on 17m
                         tempWAZ17All = tempWAZ17All & strWAZ & vbNewLine
                         numWAZ17All = numWAZ17All + 1
                     End If
 
                     If posQSL <> 0 Or posLOTW <> 0 Then 'WAZ confirmed on 17m
-                        If InStr(tempWAZcfd17All, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZcfd17All, strWAZ) = 0 Then
                             tempWAZcfd17All = tempWAZcfd17All & strWAZ & vbNewLine
                             numWAZcfd17All = numWAZcfd17All + 1
                         End If
@@ -455,13 +457,13 @@ Partial Public Class Form1
                         End If
                     End If
 
-                    If InStr(tempWAZ15All, strWAZ) = 0 Then 'WAZ worked on 15m
+                    If strWAZ <> "" And InStr(tempWAZ15All, strWAZ) = 0 Then 'WAZ worked on 15m
                         tempWAZ15All = tempWAZ15All & strWAZ & vbNewLine
                         numWAZ15All = numWAZ15All + 1
                     End If
 
                     If posQSL <> 0 Or posLOTW <> 0 Then 'WAZ confirmed on 15m
-                        If InStr(tempWAZcfd15All, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZcfd15All, strWAZ) = 0 Then
                             tempWAZcfd15All = tempWAZcfd15All & strWAZ & vbNewLine
                             numWAZcfd15All = numWAZcfd15All + 1
                         End If
@@ -492,13 +494,13 @@ Partial Public Class Form1
                         End If
                     End If
 
-                    If InStr(tempWAZ12All, strWAZ) = 0 Then 'WAZ worked on 12m
+                    If strWAZ <> "" And InStr(tempWAZ12All, strWAZ) = 0 Then 'WAZ worked on 12m
                         tempWAZ12All = tempWAZ12All & strWAZ & vbNewLine
                         numWAZ12All = numWAZ12All + 1
                     End If
 
                     If posQSL <> 0 Or posLOTW <> 0 Then 'WAZ confirmed on 12m
-                        If InStr(tempWAZcfd12All, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZcfd12All, strWAZ) = 0 Then
                             tempWAZcfd12All = tempWAZcfd12All & strWAZ & vbNewLine
                             numWAZcfd12All = numWAZcfd12All + 1
                         End If
@@ -529,13 +531,13 @@ Partial Public Class Form1
                         End If
                     End If
 
-                    If InStr(tempWAZ10All, strWAZ) = 0 Then 'WAZ worked on 10m
+                    If strWAZ <> "" And InStr(tempWAZ10All, strWAZ) = 0 Then 'WAZ worked on 10m
                         tempWAZ10All = tempWAZ10All & strWAZ & vbNewLine
                         numWAZ10All = numWAZ10All + 1
                     End If
 
                     If posQSL <> 0 Or posLOTW <> 0 Then 'WAZ confirmed on 10m
-                        If InStr(tempWAZcfd10All, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZcfd10All, strWAZ) = 0 Then
                             tempWAZcfd10All = tempWAZcfd10All & strWAZ & vbNewLine
                             numWAZcfd10All = numWAZcfd10All + 1
                         End If
@@ -566,13 +568,13 @@ Partial Public Class Form1
                         End If
                     End If
 
-                    If InStr(tempWAZ6All, strWAZ) = 0 Then 'WAZ worked on 6m
+                    If strWAZ <> "" And InStr(tempWAZ6All, strWAZ) = 0 Then 'WAZ worked on 6m
                         tempWAZ6All = tempWAZ6All & strWAZ & vbNewLine
                         numWAZ6All = numWAZ6All + 1
                     End If
 
                     If posQSL <> 0 Or posLOTW <> 0 Then 'WAZ confirmed on 6m
-                        If InStr(tempWAZcfd6All, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZcfd6All, strWAZ) = 0 Then
                             tempWAZcfd6All = tempWAZcfd6All & strWAZ & vbNewLine
                             numWAZcfd6All = numWAZcfd6All + 1
                         End If
@@ -609,13 +611,13 @@ Partial Public Class Form1
                             numDXCCcfdOthersAll = numDXCCcfdOthersAll + 1
                         End If
                     End If
-                    If InStr(tempWAZOthersAll, strWAZ) = 0 Then
+                    If strWAZ <> "" And InStr(tempWAZOthersAll, strWAZ) = 0 Then
                         tempWAZOthersAll = tempWAZOthersAll & strWAZ & vbNewLine
                         numWAZOthersAll = numWAZOthersAll + 1
                     End If
 
                     If posQSL <> 0 Or posLOTW <> 0 Then
-                        If InStr(tempWAZcfdOthersAll, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZcfdOthersAll, strWAZ) = 0 Then
                             tempWAZcfdOthersAll = tempWAZcfdOthersAll & strWAZ & vbNewLine
                             numWAZcfdOthersAll = numWAZcfdOthersAll + 1
                         End If

@@ -40,20 +40,20 @@ Partial Public Class Form1
                 End If
 
                 ' WAZ uses the same append-then-count rule as DXCC, with its own list.
-                If InStr(tempWAZTotalCW, strWAZ) = 0 Then
+                If strWAZ <> "" And InStr(tempWAZTotalCW, strWAZ) = 0 Then
                     tempWAZTotalCW = tempWAZTotalCW & strWAZ & vbCrLf
                     numWAZTotalCW = numWAZTotalCW + 1
                 End If
 
                 ' The cfd WAZ list has the same nonzero test as the cfd DXCC list above.
                 If posQSL <> 0 Or posLOTW <> 0 Then
-                    If InStr(tempWAZcfdTotalCW, strWAZ) = 0 Then
+                    If strWAZ <> "" And InStr(tempWAZcfdTotalCW, strWAZ) = 0 Then
                         tempWAZcfdTotalCW = tempWAZcfdTotalCW & strWAZ & vbCrLf
                         numWAZcfdTotalCW = numWAZcfdTotalCW + 1
                     End If
                 End If
 
-                ' Nothing is added to the WAS lists when strWAS is empty, unlike the DXCC and WAZ
+                ' Nothing is added to the WAS lists when strWAS is empty, unlike the DXCC
                 ' checks, which have no empty guard. Such a contact still counts toward
                 ' numTotalCW, DXCC and WAZ. And evaluates both operands, so the InStr call runs
                 ' even for an empty strWAS; only the combined result decides.
@@ -97,13 +97,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ160CW, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ160CW, strWAZ) = 0 Then
                             tempWAZ160CW = tempWAZ160CW & strWAZ & vbCrLf
                             numWAZ160CW = numWAZ160CW + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd160CW, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd160CW, strWAZ) = 0 Then
                                 tempWAZcfd160CW = tempWAZcfd160CW & strWAZ & vbCrLf
                                 numWAZcfd160CW = numWAZcfd160CW + 1
                             End If
@@ -136,13 +136,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ80CW, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ80CW, strWAZ) = 0 Then
                             tempWAZ80CW = tempWAZ80CW & strWAZ & vbCrLf
                             numWAZ80CW = numWAZ80CW + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd80CW, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd80CW, strWAZ) = 0 Then
                                 tempWAZcfd80CW = tempWAZcfd80CW & strWAZ & vbCrLf
                                 numWAZcfd80CW = numWAZcfd80CW + 1
                             End If
@@ -174,13 +174,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ40CW, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ40CW, strWAZ) = 0 Then
                             tempWAZ40CW = tempWAZ40CW & strWAZ & vbCrLf
                             numWAZ40CW = numWAZ40CW + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd40CW, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd40CW, strWAZ) = 0 Then
                                 tempWAZcfd40CW = tempWAZcfd40CW & strWAZ & vbCrLf
                                 numWAZcfd40CW = numWAZcfd40CW + 1
                             End If
@@ -212,13 +212,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ30CW, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ30CW, strWAZ) = 0 Then
                             tempWAZ30CW = tempWAZ30CW & strWAZ & vbCrLf
                             numWAZ30CW = numWAZ30CW + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd30CW, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd30CW, strWAZ) = 0 Then
                                 tempWAZcfd30CW = tempWAZcfd30CW & strWAZ & vbCrLf
                                 numWAZcfd30CW = numWAZcfd30CW + 1
                             End If
@@ -251,13 +251,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ20CW, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ20CW, strWAZ) = 0 Then
                             tempWAZ20CW = tempWAZ20CW & strWAZ & vbCrLf
                             numWAZ20CW = numWAZ20CW + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd20CW, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd20CW, strWAZ) = 0 Then
                                 tempWAZcfd20CW = tempWAZcfd20CW & strWAZ & vbCrLf
                                 numWAZcfd20CW = numWAZcfd20CW + 1
                             End If
@@ -289,13 +289,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ17CW, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ17CW, strWAZ) = 0 Then
                             tempWAZ17CW = tempWAZ17CW & strWAZ & vbCrLf
                             numWAZ17CW = numWAZ17CW + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd17CW, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd17CW, strWAZ) = 0 Then
                                 tempWAZcfd17CW = tempWAZcfd17CW & strWAZ & vbCrLf
                                 numWAZcfd17CW = numWAZcfd17CW + 1
                             End If
@@ -327,13 +327,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ15CW, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ15CW, strWAZ) = 0 Then
                             tempWAZ15CW = tempWAZ15CW & strWAZ & vbCrLf
                             numWAZ15CW = numWAZ15CW + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd15CW, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd15CW, strWAZ) = 0 Then
                                 tempWAZcfd15CW = tempWAZcfd15CW & strWAZ & vbCrLf
                                 numWAZcfd15CW = numWAZcfd15CW + 1
                             End If
@@ -365,13 +365,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ12CW, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ12CW, strWAZ) = 0 Then
                             tempWAZ12CW = tempWAZ12CW & strWAZ & vbCrLf
                             numWAZ12CW = numWAZ12CW + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd12CW, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd12CW, strWAZ) = 0 Then
                                 tempWAZcfd12CW = tempWAZcfd12CW & strWAZ & vbCrLf
                                 numWAZcfd12CW = numWAZcfd12CW + 1
                             End If
@@ -403,13 +403,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ10CW, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ10CW, strWAZ) = 0 Then
                             tempWAZ10CW = tempWAZ10CW & strWAZ & vbCrLf
                             numWAZ10CW = numWAZ10CW + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd10CW, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd10CW, strWAZ) = 0 Then
                                 tempWAZcfd10CW = tempWAZcfd10CW & strWAZ & vbCrLf
                                 numWAZcfd10CW = numWAZcfd10CW + 1
                             End If
@@ -441,13 +441,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ6CW, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ6CW, strWAZ) = 0 Then
                             tempWAZ6CW = tempWAZ6CW & strWAZ & vbCrLf
                             numWAZ6CW = numWAZ6CW + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd6CW, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd6CW, strWAZ) = 0 Then
                                 tempWAZcfd6CW = tempWAZcfd6CW & strWAZ & vbCrLf
                                 numWAZcfd6CW = numWAZcfd6CW + 1
                             End If
@@ -484,13 +484,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZOthersCW, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZOthersCW, strWAZ) = 0 Then
                             tempWAZOthersCW = tempWAZOthersCW & strWAZ & vbCrLf
                             numWAZOthersCW = numWAZOthersCW + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfdOthersCW, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfdOthersCW, strWAZ) = 0 Then
                                 tempWAZcfdOthersCW = tempWAZcfdOthersCW & strWAZ & vbCrLf
                                 numWAZcfdOthersCW = numWAZcfdOthersCW + 1
                             End If
@@ -527,13 +527,13 @@ Partial Public Class Form1
                     End If
                 End If
 
-                If InStr(tempWAZTotalFT4, strWAZ) = 0 Then
+                If strWAZ <> "" And InStr(tempWAZTotalFT4, strWAZ) = 0 Then
                     tempWAZTotalFT4 = tempWAZTotalFT4 & strWAZ & vbCrLf
                     numWAZTotalFT4 = numWAZTotalFT4 + 1
                 End If
 
                 If posQSL <> 0 Or posLOTW <> 0 Then
-                    If InStr(tempWAZcfdTotalFT4, strWAZ) = 0 Then
+                    If strWAZ <> "" And InStr(tempWAZcfdTotalFT4, strWAZ) = 0 Then
                         tempWAZcfdTotalFT4 = tempWAZcfdTotalFT4 & strWAZ & vbCrLf
                         numWAZcfdTotalFT4 = numWAZcfdTotalFT4 + 1
                     End If
@@ -570,13 +570,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ160FT4, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ160FT4, strWAZ) = 0 Then
                             tempWAZ160FT4 = tempWAZ160FT4 & strWAZ & vbCrLf
                             numWAZ160FT4 = numWAZ160FT4 + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd160FT4, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd160FT4, strWAZ) = 0 Then
                                 tempWAZcfd160FT4 = tempWAZcfd160FT4 & strWAZ & vbCrLf
                                 numWAZcfd160FT4 = numWAZcfd160FT4 + 1
                             End If
@@ -608,13 +608,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ80FT4, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ80FT4, strWAZ) = 0 Then
                             tempWAZ80FT4 = tempWAZ80FT4 & strWAZ & vbCrLf
                             numWAZ80FT4 = numWAZ80FT4 + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd80FT4, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd80FT4, strWAZ) = 0 Then
                                 tempWAZcfd80FT4 = tempWAZcfd80FT4 & strWAZ & vbCrLf
                                 numWAZcfd80FT4 = numWAZcfd80FT4 + 1
                             End If
@@ -646,13 +646,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ40FT4, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ40FT4, strWAZ) = 0 Then
                             tempWAZ40FT4 = tempWAZ40FT4 & strWAZ & vbCrLf
                             numWAZ40FT4 = numWAZ40FT4 + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd40FT4, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd40FT4, strWAZ) = 0 Then
                                 tempWAZcfd40FT4 = tempWAZcfd40FT4 & strWAZ & vbCrLf
                                 numWAZcfd40FT4 = numWAZcfd40FT4 + 1
                             End If
@@ -684,13 +684,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ30FT4, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ30FT4, strWAZ) = 0 Then
                             tempWAZ30FT4 = tempWAZ30FT4 & strWAZ & vbCrLf
                             numWAZ30FT4 = numWAZ30FT4 + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd30FT4, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd30FT4, strWAZ) = 0 Then
                                 tempWAZcfd30FT4 = tempWAZcfd30FT4 & strWAZ & vbCrLf
                                 numWAZcfd30FT4 = numWAZcfd30FT4 + 1
                             End If
@@ -722,13 +722,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ20FT4, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ20FT4, strWAZ) = 0 Then
                             tempWAZ20FT4 = tempWAZ20FT4 & strWAZ & vbCrLf
                             numWAZ20FT4 = numWAZ20FT4 + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd20FT4, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd20FT4, strWAZ) = 0 Then
                                 tempWAZcfd20FT4 = tempWAZcfd20FT4 & strWAZ & vbCrLf
                                 numWAZcfd20FT4 = numWAZcfd20FT4 + 1
                             End If
@@ -760,13 +760,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ17FT4, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ17FT4, strWAZ) = 0 Then
                             tempWAZ17FT4 = tempWAZ17FT4 & strWAZ & vbCrLf
                             numWAZ17FT4 = numWAZ17FT4 + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd17FT4, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd17FT4, strWAZ) = 0 Then
                                 tempWAZcfd17FT4 = tempWAZcfd17FT4 & strWAZ & vbCrLf
                                 numWAZcfd17FT4 = numWAZcfd17FT4 + 1
                             End If
@@ -798,13 +798,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ15FT4, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ15FT4, strWAZ) = 0 Then
                             tempWAZ15FT4 = tempWAZ15FT4 & strWAZ & vbCrLf
                             numWAZ15FT4 = numWAZ15FT4 + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd15FT4, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd15FT4, strWAZ) = 0 Then
                                 tempWAZcfd15FT4 = tempWAZcfd15FT4 & strWAZ & vbCrLf
                                 numWAZcfd15FT4 = numWAZcfd15FT4 + 1
                             End If
@@ -836,13 +836,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ12FT4, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ12FT4, strWAZ) = 0 Then
                             tempWAZ12FT4 = tempWAZ12FT4 & strWAZ & vbCrLf
                             numWAZ12FT4 = numWAZ12FT4 + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd12FT4, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd12FT4, strWAZ) = 0 Then
                                 tempWAZcfd12FT4 = tempWAZcfd12FT4 & strWAZ & vbCrLf
                                 numWAZcfd12FT4 = numWAZcfd12FT4 + 1
                             End If
@@ -874,13 +874,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ10FT4, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ10FT4, strWAZ) = 0 Then
                             tempWAZ10FT4 = tempWAZ10FT4 & strWAZ & vbCrLf
                             numWAZ10FT4 = numWAZ10FT4 + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd10FT4, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd10FT4, strWAZ) = 0 Then
                                 tempWAZcfd10FT4 = tempWAZcfd10FT4 & strWAZ & vbCrLf
                                 numWAZcfd10FT4 = numWAZcfd10FT4 + 1
                             End If
@@ -912,13 +912,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ6FT4, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ6FT4, strWAZ) = 0 Then
                             tempWAZ6FT4 = tempWAZ6FT4 & strWAZ & vbCrLf
                             numWAZ6FT4 = numWAZ6FT4 + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd6FT4, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd6FT4, strWAZ) = 0 Then
                                 tempWAZcfd6FT4 = tempWAZcfd6FT4 & strWAZ & vbCrLf
                                 numWAZcfd6FT4 = numWAZcfd6FT4 + 1
                             End If
@@ -951,13 +951,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZOthersFT4, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZOthersFT4, strWAZ) = 0 Then
                             tempWAZOthersFT4 = tempWAZOthersFT4 & strWAZ & vbCrLf
                             numWAZOthersFT4 = numWAZOthersFT4 + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfdOthersFT4, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfdOthersFT4, strWAZ) = 0 Then
                                 tempWAZcfdOthersFT4 = tempWAZcfdOthersFT4 & strWAZ & vbCrLf
                                 numWAZcfdOthersFT4 = numWAZcfdOthersFT4 + 1
                             End If
@@ -995,13 +995,13 @@ Partial Public Class Form1
 
                 ' For example, FT8 contacts with WAZ values 3, 3 and 5 leave numWAZTotalFT8 at 2
                 ' and tempWAZTotalFT8 holding two entries.
-                If InStr(tempWAZTotalFT8, strWAZ) = 0 Then
+                If strWAZ <> "" And InStr(tempWAZTotalFT8, strWAZ) = 0 Then
                     tempWAZTotalFT8 = tempWAZTotalFT8 & strWAZ & vbCrLf
                     numWAZTotalFT8 = numWAZTotalFT8 + 1
                 End If
 
                 If posQSL <> 0 Or posLOTW <> 0 Then
-                    If InStr(tempWAZcfdTotalFT8, strWAZ) = 0 Then
+                    If strWAZ <> "" And InStr(tempWAZcfdTotalFT8, strWAZ) = 0 Then
                         tempWAZcfdTotalFT8 = tempWAZcfdTotalFT8 & strWAZ & vbCrLf
                         numWAZcfdTotalFT8 = numWAZcfdTotalFT8 + 1
                     End If
@@ -1038,13 +1038,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ160FT8, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ160FT8, strWAZ) = 0 Then
                             tempWAZ160FT8 = tempWAZ160FT8 & strWAZ & vbCrLf
                             numWAZ160FT8 = numWAZ160FT8 + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd160FT8, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd160FT8, strWAZ) = 0 Then
                                 tempWAZcfd160FT8 = tempWAZcfd160FT8 & strWAZ & vbCrLf
                                 numWAZcfd160FT8 = numWAZcfd160FT8 + 1
                             End If
@@ -1076,13 +1076,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ80FT8, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ80FT8, strWAZ) = 0 Then
                             tempWAZ80FT8 = tempWAZ80FT8 & strWAZ & vbCrLf
                             numWAZ80FT8 = numWAZ80FT8 + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd80FT8, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd80FT8, strWAZ) = 0 Then
                                 tempWAZcfd80FT8 = tempWAZcfd80FT8 & strWAZ & vbCrLf
                                 numWAZcfd80FT8 = numWAZcfd80FT8 + 1
                             End If
@@ -1114,13 +1114,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ40FT8, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ40FT8, strWAZ) = 0 Then
                             tempWAZ40FT8 = tempWAZ40FT8 & strWAZ & vbCrLf
                             numWAZ40FT8 = numWAZ40FT8 + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd40FT8, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd40FT8, strWAZ) = 0 Then
                                 tempWAZcfd40FT8 = tempWAZcfd40FT8 & strWAZ & vbCrLf
                                 numWAZcfd40FT8 = numWAZcfd40FT8 + 1
                             End If
@@ -1152,13 +1152,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ30FT8, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ30FT8, strWAZ) = 0 Then
                             tempWAZ30FT8 = tempWAZ30FT8 & strWAZ & vbCrLf
                             numWAZ30FT8 = numWAZ30FT8 + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd30FT8, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd30FT8, strWAZ) = 0 Then
                                 tempWAZcfd30FT8 = tempWAZcfd30FT8 & strWAZ & vbCrLf
                                 numWAZcfd30FT8 = numWAZcfd30FT8 + 1
                             End If
@@ -1190,13 +1190,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ20FT8, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ20FT8, strWAZ) = 0 Then
                             tempWAZ20FT8 = tempWAZ20FT8 & strWAZ & vbCrLf
                             numWAZ20FT8 = numWAZ20FT8 + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd20FT8, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd20FT8, strWAZ) = 0 Then
                                 tempWAZcfd20FT8 = tempWAZcfd20FT8 & strWAZ & vbCrLf
                                 numWAZcfd20FT8 = numWAZcfd20FT8 + 1
                             End If
@@ -1228,13 +1228,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ17FT8, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ17FT8, strWAZ) = 0 Then
                             tempWAZ17FT8 = tempWAZ17FT8 & strWAZ & vbCrLf
                             numWAZ17FT8 = numWAZ17FT8 + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd17FT8, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd17FT8, strWAZ) = 0 Then
                                 tempWAZcfd17FT8 = tempWAZcfd17FT8 & strWAZ & vbCrLf
                                 numWAZcfd17FT8 = numWAZcfd17FT8 + 1
                             End If
@@ -1266,13 +1266,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ15FT8, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ15FT8, strWAZ) = 0 Then
                             tempWAZ15FT8 = tempWAZ15FT8 & strWAZ & vbCrLf
                             numWAZ15FT8 = numWAZ15FT8 + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd15FT8, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd15FT8, strWAZ) = 0 Then
                                 tempWAZcfd15FT8 = tempWAZcfd15FT8 & strWAZ & vbCrLf
                                 numWAZcfd15FT8 = numWAZcfd15FT8 + 1
                             End If
@@ -1304,13 +1304,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ12FT8, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ12FT8, strWAZ) = 0 Then
                             tempWAZ12FT8 = tempWAZ12FT8 & strWAZ & vbCrLf
                             numWAZ12FT8 = numWAZ12FT8 + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd12FT8, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd12FT8, strWAZ) = 0 Then
                                 tempWAZcfd12FT8 = tempWAZcfd12FT8 & strWAZ & vbCrLf
                                 numWAZcfd12FT8 = numWAZcfd12FT8 + 1
                             End If
@@ -1342,13 +1342,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ10FT8, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ10FT8, strWAZ) = 0 Then
                             tempWAZ10FT8 = tempWAZ10FT8 & strWAZ & vbCrLf
                             numWAZ10FT8 = numWAZ10FT8 + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd10FT8, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd10FT8, strWAZ) = 0 Then
                                 tempWAZcfd10FT8 = tempWAZcfd10FT8 & strWAZ & vbCrLf
                                 numWAZcfd10FT8 = numWAZcfd10FT8 + 1
                             End If
@@ -1380,13 +1380,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ6FT8, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ6FT8, strWAZ) = 0 Then
                             tempWAZ6FT8 = tempWAZ6FT8 & strWAZ & vbCrLf
                             numWAZ6FT8 = numWAZ6FT8 + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd6FT8, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd6FT8, strWAZ) = 0 Then
                                 tempWAZcfd6FT8 = tempWAZcfd6FT8 & strWAZ & vbCrLf
                                 numWAZcfd6FT8 = numWAZcfd6FT8 + 1
                             End If
@@ -1418,13 +1418,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZOthersFT8, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZOthersFT8, strWAZ) = 0 Then
                             tempWAZOthersFT8 = tempWAZOthersFT8 & strWAZ & vbCrLf
                             numWAZOthersFT8 = numWAZOthersFT8 + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfdOthersFT8, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfdOthersFT8, strWAZ) = 0 Then
                                 tempWAZcfdOthersFT8 = tempWAZcfdOthersFT8 & strWAZ & vbCrLf
                                 numWAZcfdOthersFT8 = numWAZcfdOthersFT8 + 1
                             End If
@@ -1469,13 +1469,13 @@ Partial Public Class Form1
                     End If
                 End If
 
-                If InStr(tempWAZTotalPSK, strWAZ) = 0 Then
+                If strWAZ <> "" And InStr(tempWAZTotalPSK, strWAZ) = 0 Then
                     tempWAZTotalPSK = tempWAZTotalPSK & strWAZ & vbCrLf
                     numWAZTotalPSK = numWAZTotalPSK + 1
                 End If
 
                 If posQSL <> 0 Or posLOTW <> 0 Then
-                    If InStr(tempWAZcfdTotalPSK, strWAZ) = 0 Then
+                    If strWAZ <> "" And InStr(tempWAZcfdTotalPSK, strWAZ) = 0 Then
                         tempWAZcfdTotalPSK = tempWAZcfdTotalPSK & strWAZ & vbCrLf
                         numWAZcfdTotalPSK = numWAZcfdTotalPSK + 1
                     End If
@@ -1510,13 +1510,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ160PSK, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ160PSK, strWAZ) = 0 Then
                             tempWAZ160PSK = tempWAZ160PSK & strWAZ & vbCrLf
                             numWAZ160PSK = numWAZ160PSK + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd160PSK, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd160PSK, strWAZ) = 0 Then
                                 tempWAZcfd160PSK = tempWAZcfd160PSK & strWAZ & vbCrLf
                                 numWAZcfd160PSK = numWAZcfd160PSK + 1
                             End If
@@ -1548,13 +1548,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ80PSK, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ80PSK, strWAZ) = 0 Then
                             tempWAZ80PSK = tempWAZ80PSK & strWAZ & vbCrLf
                             numWAZ80PSK = numWAZ80PSK + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd80PSK, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd80PSK, strWAZ) = 0 Then
                                 tempWAZcfd80PSK = tempWAZcfd80PSK & strWAZ & vbCrLf
                                 numWAZcfd80PSK = numWAZcfd80PSK + 1
                             End If
@@ -1586,13 +1586,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ40PSK, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ40PSK, strWAZ) = 0 Then
                             tempWAZ40PSK = tempWAZ40PSK & strWAZ & vbCrLf
                             numWAZ40PSK = numWAZ40PSK + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd40PSK, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd40PSK, strWAZ) = 0 Then
                                 tempWAZcfd40PSK = tempWAZcfd40PSK & strWAZ & vbCrLf
                                 numWAZcfd40PSK = numWAZcfd40PSK + 1
                             End If
@@ -1624,13 +1624,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ30PSK, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ30PSK, strWAZ) = 0 Then
                             tempWAZ30PSK = tempWAZ30PSK & strWAZ & vbCrLf
                             numWAZ30PSK = numWAZ30PSK + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd30PSK, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd30PSK, strWAZ) = 0 Then
                                 tempWAZcfd30PSK = tempWAZcfd30PSK & strWAZ & vbCrLf
                                 numWAZcfd30PSK = numWAZcfd30PSK + 1
                             End If
@@ -1662,13 +1662,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ20PSK, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ20PSK, strWAZ) = 0 Then
                             tempWAZ20PSK = tempWAZ20PSK & strWAZ & vbCrLf
                             numWAZ20PSK = numWAZ20PSK + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd20PSK, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd20PSK, strWAZ) = 0 Then
                                 tempWAZcfd20PSK = tempWAZcfd20PSK & strWAZ & vbCrLf
                                 numWAZcfd20PSK = numWAZcfd20PSK + 1
                             End If
@@ -1700,13 +1700,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ17PSK, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ17PSK, strWAZ) = 0 Then
                             tempWAZ17PSK = tempWAZ17PSK & strWAZ & vbCrLf
                             numWAZ17PSK = numWAZ17PSK + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd17PSK, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd17PSK, strWAZ) = 0 Then
                                 tempWAZcfd17PSK = tempWAZcfd17PSK & strWAZ & vbCrLf
                                 numWAZcfd17PSK = numWAZcfd17PSK + 1
                             End If
@@ -1738,13 +1738,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ15PSK, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ15PSK, strWAZ) = 0 Then
                             tempWAZ15PSK = tempWAZ15PSK & strWAZ & vbCrLf
                             numWAZ15PSK = numWAZ15PSK + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd15PSK, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd15PSK, strWAZ) = 0 Then
                                 tempWAZcfd15PSK = tempWAZcfd15PSK & strWAZ & vbCrLf
                                 numWAZcfd15PSK = numWAZcfd15PSK + 1
                             End If
@@ -1776,13 +1776,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ12PSK, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ12PSK, strWAZ) = 0 Then
                             tempWAZ12PSK = tempWAZ12PSK & strWAZ & vbCrLf
                             numWAZ12PSK = numWAZ12PSK + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd12PSK, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd12PSK, strWAZ) = 0 Then
                                 tempWAZcfd12PSK = tempWAZcfd12PSK & strWAZ & vbCrLf
                                 numWAZcfd12PSK = numWAZcfd12PSK + 1
                             End If
@@ -1814,13 +1814,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ10PSK, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ10PSK, strWAZ) = 0 Then
                             tempWAZ10PSK = tempWAZ10PSK & strWAZ & vbCrLf
                             numWAZ10PSK = numWAZ10PSK + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd10PSK, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd10PSK, strWAZ) = 0 Then
                                 tempWAZcfd10PSK = tempWAZcfd10PSK & strWAZ & vbCrLf
                                 numWAZcfd10PSK = numWAZcfd10PSK + 1
                             End If
@@ -1852,13 +1852,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ6PSK, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ6PSK, strWAZ) = 0 Then
                             tempWAZ6PSK = tempWAZ6PSK & strWAZ & vbCrLf
                             numWAZ6PSK = numWAZ6PSK + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd6PSK, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd6PSK, strWAZ) = 0 Then
                                 tempWAZcfd6PSK = tempWAZcfd6PSK & strWAZ & vbCrLf
                                 numWAZcfd6PSK = numWAZcfd6PSK + 1
                             End If
@@ -1891,13 +1891,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZOthersPSK, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZOthersPSK, strWAZ) = 0 Then
                             tempWAZOthersPSK = tempWAZOthersPSK & strWAZ & vbCrLf
                             numWAZOthersPSK = numWAZOthersPSK + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfdOthersPSK, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfdOthersPSK, strWAZ) = 0 Then
                                 tempWAZcfdOthersPSK = tempWAZcfdOthersPSK & strWAZ & vbCrLf
                                 numWAZcfdOthersPSK = numWAZcfdOthersPSK + 1
                             End If
@@ -1932,13 +1932,13 @@ Partial Public Class Form1
                     End If
                 End If
 
-                If InStr(tempWAZTotalRTTY, strWAZ) = 0 Then
+                If strWAZ <> "" And InStr(tempWAZTotalRTTY, strWAZ) = 0 Then
                     tempWAZTotalRTTY = tempWAZTotalRTTY & strWAZ & vbCrLf
                     numWAZTotalRTTY = numWAZTotalRTTY + 1
                 End If
 
                 If posQSL <> 0 Or posLOTW <> 0 Then
-                    If InStr(tempWAZcfdTotalRTTY, strWAZ) = 0 Then
+                    If strWAZ <> "" And InStr(tempWAZcfdTotalRTTY, strWAZ) = 0 Then
                         tempWAZcfdTotalRTTY = tempWAZcfdTotalRTTY & strWAZ & vbCrLf
                         numWAZcfdTotalRTTY = numWAZcfdTotalRTTY + 1
                     End If
@@ -1973,13 +1973,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ160RTTY, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ160RTTY, strWAZ) = 0 Then
                             tempWAZ160RTTY = tempWAZ160RTTY & strWAZ & vbCrLf
                             numWAZ160RTTY = numWAZ160RTTY + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd160RTTY, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd160RTTY, strWAZ) = 0 Then
                                 tempWAZcfd160RTTY = tempWAZcfd160RTTY & strWAZ & vbCrLf
                                 numWAZcfd160RTTY = numWAZcfd160RTTY + 1
                             End If
@@ -2011,13 +2011,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ80RTTY, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ80RTTY, strWAZ) = 0 Then
                             tempWAZ80RTTY = tempWAZ80RTTY & strWAZ & vbCrLf
                             numWAZ80RTTY = numWAZ80RTTY + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd80RTTY, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd80RTTY, strWAZ) = 0 Then
                                 tempWAZcfd80RTTY = tempWAZcfd80RTTY & strWAZ & vbCrLf
                                 numWAZcfd80RTTY = numWAZcfd80RTTY + 1
                             End If
@@ -2050,13 +2050,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ40RTTY, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ40RTTY, strWAZ) = 0 Then
                             tempWAZ40RTTY = tempWAZ40RTTY & strWAZ & vbCrLf
                             numWAZ40RTTY = numWAZ40RTTY + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd40RTTY, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd40RTTY, strWAZ) = 0 Then
                                 tempWAZcfd40RTTY = tempWAZcfd40RTTY & strWAZ & vbCrLf
                                 numWAZcfd40RTTY = numWAZcfd40RTTY + 1
                             End If
@@ -2088,13 +2088,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ30RTTY, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ30RTTY, strWAZ) = 0 Then
                             tempWAZ30RTTY = tempWAZ30RTTY & strWAZ & vbCrLf
                             numWAZ30RTTY = numWAZ30RTTY + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd30RTTY, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd30RTTY, strWAZ) = 0 Then
                                 tempWAZcfd30RTTY = tempWAZcfd30RTTY & strWAZ & vbCrLf
                                 numWAZcfd30RTTY = numWAZcfd30RTTY + 1
                             End If
@@ -2127,13 +2127,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ20RTTY, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ20RTTY, strWAZ) = 0 Then
                             tempWAZ20RTTY = tempWAZ20RTTY & strWAZ & vbCrLf
                             numWAZ20RTTY = numWAZ20RTTY + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd20RTTY, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd20RTTY, strWAZ) = 0 Then
                                 tempWAZcfd20RTTY = tempWAZcfd20RTTY & strWAZ & vbCrLf
                                 numWAZcfd20RTTY = numWAZcfd20RTTY + 1
                             End If
@@ -2166,13 +2166,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ17RTTY, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ17RTTY, strWAZ) = 0 Then
                             tempWAZ17RTTY = tempWAZ17RTTY & strWAZ & vbCrLf
                             numWAZ17RTTY = numWAZ17RTTY + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd17RTTY, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd17RTTY, strWAZ) = 0 Then
                                 tempWAZcfd17RTTY = tempWAZcfd17RTTY & strWAZ & vbCrLf
                                 numWAZcfd17RTTY = numWAZcfd17RTTY + 1
                             End If
@@ -2205,13 +2205,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ15RTTY, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ15RTTY, strWAZ) = 0 Then
                             tempWAZ15RTTY = tempWAZ15RTTY & strWAZ & vbCrLf
                             numWAZ15RTTY = numWAZ15RTTY + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd15RTTY, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd15RTTY, strWAZ) = 0 Then
                                 tempWAZcfd15RTTY = tempWAZcfd15RTTY & strWAZ & vbCrLf
                                 numWAZcfd15RTTY = numWAZcfd15RTTY + 1
                             End If
@@ -2244,13 +2244,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ12RTTY, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ12RTTY, strWAZ) = 0 Then
                             tempWAZ12RTTY = tempWAZ12RTTY & strWAZ & vbCrLf
                             numWAZ12RTTY = numWAZ12RTTY + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd12RTTY, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd12RTTY, strWAZ) = 0 Then
                                 tempWAZcfd12RTTY = tempWAZcfd12RTTY & strWAZ & vbCrLf
                                 numWAZcfd12RTTY = numWAZcfd12RTTY + 1
                             End If
@@ -2283,13 +2283,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ10RTTY, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ10RTTY, strWAZ) = 0 Then
                             tempWAZ10RTTY = tempWAZ10RTTY & strWAZ & vbCrLf
                             numWAZ10RTTY = numWAZ10RTTY + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd10RTTY, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd10RTTY, strWAZ) = 0 Then
                                 tempWAZcfd10RTTY = tempWAZcfd10RTTY & strWAZ & vbCrLf
                                 numWAZcfd10RTTY = numWAZcfd10RTTY + 1
                             End If
@@ -2322,13 +2322,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ6RTTY, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ6RTTY, strWAZ) = 0 Then
                             tempWAZ6RTTY = tempWAZ6RTTY & strWAZ & vbCrLf
                             numWAZ6RTTY = numWAZ6RTTY + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd6RTTY, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd6RTTY, strWAZ) = 0 Then
                                 tempWAZcfd6RTTY = tempWAZcfd6RTTY & strWAZ & vbCrLf
                                 numWAZcfd6RTTY = numWAZcfd6RTTY + 1
                             End If
@@ -2361,13 +2361,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZOthersRTTY, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZOthersRTTY, strWAZ) = 0 Then
                             tempWAZOthersRTTY = tempWAZOthersRTTY & strWAZ & vbCrLf
                             numWAZOthersRTTY = numWAZOthersRTTY + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfdOthersRTTY, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfdOthersRTTY, strWAZ) = 0 Then
                                 tempWAZcfdOthersRTTY = tempWAZcfdOthersRTTY & strWAZ & vbCrLf
                                 numWAZcfdOthersRTTY = numWAZcfdOthersRTTY + 1
                             End If
@@ -2404,13 +2404,13 @@ Partial Public Class Form1
                     End If
                 End If
 
-                If InStr(tempWAZTotalSSB, strWAZ) = 0 Then
+                If strWAZ <> "" And InStr(tempWAZTotalSSB, strWAZ) = 0 Then
                     tempWAZTotalSSB = tempWAZTotalSSB & strWAZ & vbCrLf
                     numWAZTotalSSB = numWAZTotalSSB + 1
                 End If
 
                 If posQSL <> 0 Or posLOTW <> 0 Then
-                    If InStr(tempWAZcfdTotalSSB, strWAZ) = 0 Then
+                    If strWAZ <> "" And InStr(tempWAZcfdTotalSSB, strWAZ) = 0 Then
                         tempWAZcfdTotalSSB = tempWAZcfdTotalSSB & strWAZ & vbCrLf
                         numWAZcfdTotalSSB = numWAZcfdTotalSSB + 1
                     End If
@@ -2445,13 +2445,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ160SSB, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ160SSB, strWAZ) = 0 Then
                             tempWAZ160SSB = tempWAZ160SSB & strWAZ & vbCrLf
                             numWAZ160SSB = numWAZ160SSB + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd160SSB, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd160SSB, strWAZ) = 0 Then
                                 tempWAZcfd160SSB = tempWAZcfd160SSB & strWAZ & vbCrLf
                                 numWAZcfd160SSB = numWAZcfd160SSB + 1
                             End If
@@ -2483,13 +2483,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ80SSB, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ80SSB, strWAZ) = 0 Then
                             tempWAZ80SSB = tempWAZ80SSB & strWAZ & vbCrLf
                             numWAZ80SSB = numWAZ80SSB + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd80SSB, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd80SSB, strWAZ) = 0 Then
                                 tempWAZcfd80SSB = tempWAZcfd80SSB & strWAZ & vbCrLf
                                 numWAZcfd80SSB = numWAZcfd80SSB + 1
                             End If
@@ -2521,13 +2521,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ40SSB, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ40SSB, strWAZ) = 0 Then
                             tempWAZ40SSB = tempWAZ40SSB & strWAZ & vbCrLf
                             numWAZ40SSB = numWAZ40SSB + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd40SSB, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd40SSB, strWAZ) = 0 Then
                                 tempWAZcfd40SSB = tempWAZcfd40SSB & strWAZ & vbCrLf
                                 numWAZcfd40SSB = numWAZcfd40SSB + 1
                             End If
@@ -2560,13 +2560,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ20SSB, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ20SSB, strWAZ) = 0 Then
                             tempWAZ20SSB = tempWAZ20SSB & strWAZ & vbCrLf
                             numWAZ20SSB = numWAZ20SSB + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd20SSB, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd20SSB, strWAZ) = 0 Then
                                 tempWAZcfd20SSB = tempWAZcfd20SSB & strWAZ & vbCrLf
                                 numWAZcfd20SSB = numWAZcfd20SSB + 1
                             End If
@@ -2598,13 +2598,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ17SSB, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ17SSB, strWAZ) = 0 Then
                             tempWAZ17SSB = tempWAZ17SSB & strWAZ & vbCrLf
                             numWAZ17SSB = numWAZ17SSB + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd17SSB, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd17SSB, strWAZ) = 0 Then
                                 tempWAZcfd17SSB = tempWAZcfd17SSB & strWAZ & vbCrLf
                                 numWAZcfd17SSB = numWAZcfd17SSB + 1
                             End If
@@ -2637,13 +2637,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ15SSB, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ15SSB, strWAZ) = 0 Then
                             tempWAZ15SSB = tempWAZ15SSB & strWAZ & vbCrLf
                             numWAZ15SSB = numWAZ15SSB + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd15SSB, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd15SSB, strWAZ) = 0 Then
                                 tempWAZcfd15SSB = tempWAZcfd15SSB & strWAZ & vbCrLf
                                 numWAZcfd15SSB = numWAZcfd15SSB + 1
                             End If
@@ -2675,13 +2675,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ12SSB, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ12SSB, strWAZ) = 0 Then
                             tempWAZ12SSB = tempWAZ12SSB & strWAZ & vbCrLf
                             numWAZ12SSB = numWAZ12SSB + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd12SSB, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd12SSB, strWAZ) = 0 Then
                                 tempWAZcfd12SSB = tempWAZcfd12SSB & strWAZ & vbCrLf
                                 numWAZcfd12SSB = numWAZcfd12SSB + 1
                             End If
@@ -2714,13 +2714,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ10SSB, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ10SSB, strWAZ) = 0 Then
                             tempWAZ10SSB = tempWAZ10SSB & strWAZ & vbCrLf
                             numWAZ10SSB = numWAZ10SSB + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd10SSB, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd10SSB, strWAZ) = 0 Then
                                 tempWAZcfd10SSB = tempWAZcfd10SSB & strWAZ & vbCrLf
                                 numWAZcfd10SSB = numWAZcfd10SSB + 1
                             End If
@@ -2753,13 +2753,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ6SSB, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ6SSB, strWAZ) = 0 Then
                             tempWAZ6SSB = tempWAZ6SSB & strWAZ & vbCrLf
                             numWAZ6SSB = numWAZ6SSB + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd6SSB, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd6SSB, strWAZ) = 0 Then
                                 tempWAZcfd6SSB = tempWAZcfd6SSB & strWAZ & vbCrLf
                                 numWAZcfd6SSB = numWAZcfd6SSB + 1
                             End If
@@ -2792,13 +2792,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZOthersSSB, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZOthersSSB, strWAZ) = 0 Then
                             tempWAZOthersSSB = tempWAZOthersSSB & strWAZ & vbCrLf
                             numWAZOthersSSB = numWAZOthersSSB + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfdOthersSSB, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfdOthersSSB, strWAZ) = 0 Then
                                 tempWAZcfdOthersSSB = tempWAZcfdOthersSSB & strWAZ & vbCrLf
                                 numWAZcfdOthersSSB = numWAZcfdOthersSSB + 1
                             End If
@@ -2853,14 +2853,14 @@ Partial Public Class Form1
                     End If
                 End If
 
-                If InStr(tempWAZTotalOthers, strWAZ) = 0 Then
+                If strWAZ <> "" And InStr(tempWAZTotalOthers, strWAZ) = 0 Then
                     tempWAZTotalOthers = tempWAZTotalOthers & strWAZ & vbCrLf
                     numWAZTotalOthers = numWAZTotalOthers + 1
                 End If
 
 
                 If posQSL <> 0 Or posLOTW <> 0 Then
-                    If InStr(tempWAZcfdTotalOthers, strWAZ) = 0 Then
+                    If strWAZ <> "" And InStr(tempWAZcfdTotalOthers, strWAZ) = 0 Then
                         tempWAZcfdTotalOthers = tempWAZcfdTotalOthers & strWAZ & vbCrLf
                         numWAZcfdTotalOthers = numWAZcfdTotalOthers + 1
                     End If
@@ -2896,13 +2896,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ160Others, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ160Others, strWAZ) = 0 Then
                             tempWAZ160Others = tempWAZ160Others & strWAZ & vbCrLf
                             numWAZ160Others = numWAZ160Others + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd160Others, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd160Others, strWAZ) = 0 Then
                                 tempWAZcfd160Others = tempWAZcfd160Others & strWAZ & vbCrLf
                                 numWAZcfd160Others = numWAZcfd160Others + 1
                             End If
@@ -2934,13 +2934,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ80Others, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ80Others, strWAZ) = 0 Then
                             tempWAZ80Others = tempWAZ80Others & strWAZ & vbCrLf
                             numWAZ80Others = numWAZ80Others + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd80Others, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd80Others, strWAZ) = 0 Then
                                 tempWAZcfd80Others = tempWAZcfd80Others & strWAZ & vbCrLf
                                 numWAZcfd80Others = numWAZcfd80Others + 1
                             End If
@@ -2972,13 +2972,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ40Others, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ40Others, strWAZ) = 0 Then
                             tempWAZ40Others = tempWAZ40Others & strWAZ & vbCrLf
                             numWAZ40Others = numWAZ40Others + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd40Others, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd40Others, strWAZ) = 0 Then
                                 tempWAZcfd40Others = tempWAZcfd40Others & strWAZ & vbCrLf
                                 numWAZcfd40Others = numWAZcfd40Others + 1
                             End If
@@ -3010,13 +3010,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ30Others, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ30Others, strWAZ) = 0 Then
                             tempWAZ30Others = tempWAZ30Others & strWAZ & vbCrLf
                             numWAZ30Others = numWAZ30Others + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd30Others, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd30Others, strWAZ) = 0 Then
                                 tempWAZcfd30Others = tempWAZcfd30Others & strWAZ & vbCrLf
                                 numWAZcfd30Others = numWAZcfd30Others + 1
                             End If
@@ -3049,13 +3049,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ20Others, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ20Others, strWAZ) = 0 Then
                             tempWAZ20Others = tempWAZ20Others & strWAZ & vbCrLf
                             numWAZ20Others = numWAZ20Others + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd20Others, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd20Others, strWAZ) = 0 Then
                                 tempWAZcfd20Others = tempWAZcfd20Others & strWAZ & vbCrLf
                                 numWAZcfd20Others = numWAZcfd20Others + 1
                             End If
@@ -3088,13 +3088,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ17Others, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ17Others, strWAZ) = 0 Then
                             tempWAZ17Others = tempWAZ17Others & strWAZ & vbCrLf
                             numWAZ17Others = numWAZ17Others + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd17Others, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd17Others, strWAZ) = 0 Then
                                 tempWAZcfd17Others = tempWAZcfd17Others & strWAZ & vbCrLf
                                 numWAZcfd17Others = numWAZcfd17Others + 1
                             End If
@@ -3127,13 +3127,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ15Others, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ15Others, strWAZ) = 0 Then
                             tempWAZ15Others = tempWAZ15Others & strWAZ & vbCrLf
                             numWAZ15Others = numWAZ15Others + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd15Others, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd15Others, strWAZ) = 0 Then
                                 tempWAZcfd15Others = tempWAZcfd15Others & strWAZ & vbCrLf
                                 numWAZcfd15Others = numWAZcfd15Others + 1
                             End If
@@ -3166,13 +3166,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ12Others, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ12Others, strWAZ) = 0 Then
                             tempWAZ12Others = tempWAZ12Others & strWAZ & vbCrLf
                             numWAZ12Others = numWAZ12Others + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd12Others, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd12Others, strWAZ) = 0 Then
                                 tempWAZcfd12Others = tempWAZcfd12Others & strWAZ & vbCrLf
                                 numWAZcfd12Others = numWAZcfd12Others + 1
                             End If
@@ -3205,13 +3205,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ10Others, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ10Others, strWAZ) = 0 Then
                             tempWAZ10Others = tempWAZ10Others & strWAZ & vbCrLf
                             numWAZ10Others = numWAZ10Others + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd10Others, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd10Others, strWAZ) = 0 Then
                                 tempWAZcfd10Others = tempWAZcfd10Others & strWAZ & vbCrLf
                                 numWAZcfd10Others = numWAZcfd10Others + 1
                             End If
@@ -3244,13 +3244,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZ6Others, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZ6Others, strWAZ) = 0 Then
                             tempWAZ6Others = tempWAZ6Others & strWAZ & vbCrLf
                             numWAZ6Others = numWAZ6Others + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfd6Others, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfd6Others, strWAZ) = 0 Then
                                 tempWAZcfd6Others = tempWAZcfd6Others & strWAZ & vbCrLf
                                 numWAZcfd6Others = numWAZcfd6Others + 1
                             End If
@@ -3285,13 +3285,13 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If InStr(tempWAZOthersOthers, strWAZ) = 0 Then
+                        If strWAZ <> "" And InStr(tempWAZOthersOthers, strWAZ) = 0 Then
                             tempWAZOthersOthers = tempWAZOthersOthers & strWAZ & vbCrLf
                             numWAZOthersOthers = numWAZOthersOthers + 1
                         End If
 
                         If posQSL <> 0 Or posLOTW <> 0 Then
-                            If InStr(tempWAZcfdOthersOthers, strWAZ) = 0 Then
+                            If strWAZ <> "" And InStr(tempWAZcfdOthersOthers, strWAZ) = 0 Then
                                 tempWAZcfdOthersOthers = tempWAZcfdOthersOthers & strWAZ & vbCrLf
                                 numWAZcfdOthersOthers = numWAZcfdOthersOthers + 1
                             End If
