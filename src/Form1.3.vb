@@ -30,7 +30,7 @@ Partial Public Class Form1
                 Continue While
             End If
 
-            If InStr(strTemp, "<EOR>") = 0 Then
+            If InStr(strTemp, "<EOR>", CompareMethod.Text) = 0 Then
 
                 ' The header line is still appended to strTemp2 below, so the first record's text
                 ' starts with the header. Tag searches take the first match in that text.
