@@ -28,7 +28,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ComboBox1_Selectonchangecommitted(sender As Object, e As EventArgs) Handles ComboBox1.SelectionChangeCommitted
-        selectedYear = ComboBox2.Text
+        If CheckBox1.Checked Then selectedYear = ComboBox2.Text
         TextBox5.Text = ComboBox1.Text
         Call ClearTable()
         Call ReadADIF()
@@ -36,7 +36,7 @@ Partial Public Class Form1
 
 
     Private Sub ComboBox3_Selectonchangecommitted(sender As Object, e As EventArgs) Handles ComboBox3.SelectionChangeCommitted
-        selectedYear = ComboBox2.Text
+        If CheckBox1.Checked Then selectedYear = ComboBox2.Text
         ' Only the chart is redrawn; the log is not reread.
         Call RefreshCfmdChart()
 
