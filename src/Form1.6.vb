@@ -20,6 +20,7 @@ Partial Public Class Form1
         dg.RowCount = 3
         dg.Rows(0).Cells(0).Value = "Worked"
         dg.Rows(1).Cells(0).Value = "Cfmd"
+        dg.Rows(2).Cells(0).Value = "Not cfmd"
 
 
         ' Column 0 is the label column and gets the same tint on all three rows, which keeps it

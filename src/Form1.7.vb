@@ -16,8 +16,8 @@ Partial Public Class Form1
             .RowCount = 3
             .Rows(0).Cells(0).Value = "Worked"
             .Rows(1).Cells(0).Value = "Cfmd"
-            ' All three label cells get the same background, including row 2, whose label text is
-            ' not written here.
+            .Rows(2).Cells(0).Value = "Not cfmd"
+            ' All three label cells get the same background.
             For i = 0 To 2
                 .Rows(i).Cells(0).Style.BackColor = Color.FromArgb(192, 192, 255)
             Next i

@@ -21,8 +21,9 @@ Partial Public Class Form1
             .RowCount = 3
             .Rows(0).Cells(0).Value = "Worked"
             .Rows(1).Cells(0).Value = "Cfmd"
+            .Rows(2).Cells(0).Value = "Not cfmd"
 
-            ' The label column is tinted on all three rows, including the unlabelled third one.
+            ' The label column is tinted on all three rows.
             For q = 0 To 2
                 .Rows(q).Cells(0).Style.BackColor = Color.FromArgb(192, 192, 255)
             Next
