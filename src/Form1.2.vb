@@ -72,7 +72,7 @@ Partial Public Class Form1
 
     Private Sub OpenADIF()
         Try
-            OpenFileDialog1.ShowDialog()
+            If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
             FileADIF = OpenFileDialog1.FileName
             FileTitle = Path.GetFileName(FileADIF)
             TextBox1.Text = FileADIF
