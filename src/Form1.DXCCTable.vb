@@ -13,7 +13,7 @@ Partial Public Class Form1
     ''' 2 is worked minus confirmed. Column 0 holds the row label. Columns 1 to 12 hold the bands,
     ''' so the grid must already have at least 13 columns.
     ''' </summary>
-    Private Sub ShowTable_2Y()
+    Private Sub ShowDXCCTable()
         Dim dg As DataGridView = DataGridView2
         ' Setting RowCount keeps rows that already exist, so values and styles from an earlier
         ' call stay until they are overwritten below.

@@ -140,9 +140,9 @@ Partial Public Class Form1
 
         Chart()
         Chart_2()
-        ShowTable_2Y()
-        ShowBandSummary()
-        ShowTable_4()
+        ShowDXCCTable()
+        ShowWAZTable()
+        ShowWASTable()
         RefreshCfmdChart()
         ' The placeholder is written back into the field itself, so it stays there until the field
         ' is assigned again.

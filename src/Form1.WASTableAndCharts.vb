@@ -15,7 +15,7 @@ Partial Public Class Form1
     ''' Copies form-level counters into DataGridView4 for the mode chosen in ComboBox1. Nothing is
     ''' counted here, so the counters must already be filled before this runs.
     ''' </summary>
-    Private Sub ShowTable_4()
+    Private Sub ShowWASTable()
         With DataGridView4
             'WAS Counter
             .RowCount = 3

@@ -7,7 +7,7 @@ Partial Public Class Form1
     ''' are the bands from 160 down to 6, column 11 is the other bands and column 12 is the total.
     ''' Each call rewrites every value cell, so it can be run again whenever the mode changes.
     ''' </summary>
-    Private Sub ShowBandSummary()
+    Private Sub ShowWAZTable()
         ' The grid must already have at least 13 columns. Cells(12) is used on every row, and a
         ' narrower grid throws ArgumentOutOfRangeException.
         With DataGridView3
