@@ -1,14 +1,14 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-#Region "Chart_2"
+#Region "Band chart"
 
     ''' <summary>
     ''' Builds a one-row table with a text label in column 0 and eleven per-band totals. The totals
     ''' are not recounted here; they are whatever the num*All fields last held, 0 before any
     ''' assignment.
     ''' </summary>
-    Private Function BuildTotalsData() As DataSet
+    Private Function BuildBandTotalsData() As DataSet
         Dim ds As New DataSet
         Dim dt As New DataTable
 
@@ -48,7 +48,7 @@ Partial Public Class Form1
 
 #End Region
 
-#Region "Chart_3"
+#Region "Award chart"
 
     ''' <summary>
     ''' Clears the series first so a repeated call does not try to add series whose names already

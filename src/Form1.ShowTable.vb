@@ -138,8 +138,8 @@ Partial Public Class Form1
             .ClearSelection()
         End With
 
-        Chart()
-        Chart_2()
+        ShowModeChart()
+        ShowBandChart()
         ShowDXCCTable()
         ShowWAZTable()
         ShowWASTable()

@@ -381,7 +381,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Chart()
+    Private Sub ShowModeChart()
 
         ' Series.Add throws when a series with the same name already exists, so the old series
         ' must be cleared before a second call rebuilds them.
@@ -389,7 +389,7 @@ Partial Public Class Form1
 
         Dim dt As DataSet
 
-        dt = GetData()
+        dt = BuildModeTotalsData()
         Chart1.DataSource = dt
 
         ' chart has only one table
@@ -423,7 +423,7 @@ Partial Public Class Form1
     ''' totals, one stacked series each. The row indexes below must stay in the same order as these
     ''' columns.
     ''' </summary>
-    Private Function GetData() As DataSet
+    Private Function BuildModeTotalsData() As DataSet
         '  Make Dataset
         Dim dsData As New DataSet
 
@@ -474,18 +474,18 @@ Partial Public Class Form1
     End Function
 
     ''' <summary>
-    ''' Same pattern as Chart, bound to the DataSet from BuildTotalsData. Its first table's column 0
+    ''' Same pattern as ShowModeChart, bound to the DataSet from BuildBandTotalsData. Its first table's column 0
     ''' is the category and each later column becomes one stacked series, so that DataSet needs at
     ''' least one table with a category column.
     ''' </summary>
-    Private Sub Chart_2()
+    Private Sub ShowBandChart()
 
-        ' Cleared first for the same duplicate-name reason as in Chart.
+        ' Cleared first for the same duplicate-name reason as in ShowModeChart.
         Chart2.Series.Clear()
 
         Dim dt As DataSet
 
-        dt = BuildTotalsData()
+        dt = BuildBandTotalsData()
         Chart2.DataSource = dt
 
         ' chart has only one table
@@ -506,7 +506,7 @@ Partial Public Class Form1
             Chart2.Series(Series).YValueMembers = Series
         Next
 
-        ' Bound only after all series members are set, as in Chart.
+        ' Bound only after all series members are set, as in ShowModeChart.
         Chart2.DataBind()
 
     End Sub
