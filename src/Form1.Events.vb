@@ -18,7 +18,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub ComboBox2_Selectonchangecommitted(sender As Object, e As EventArgs) Handles ComboBox2.SelectionChangeCommitted
+    Private Sub ComboBox2_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles ComboBox2.SelectionChangeCommitted
         ' While unchecked, year choices are ignored and this year stays in force.
         If CheckBox1.Checked Then
             selectedYear = ComboBox2.Text
@@ -27,7 +27,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub ComboBox1_Selectonchangecommitted(sender As Object, e As EventArgs) Handles ComboBox1.SelectionChangeCommitted
+    Private Sub ComboBox1_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles ComboBox1.SelectionChangeCommitted
         If CheckBox1.Checked Then selectedYear = ComboBox2.Text
         TextBox5.Text = ComboBox1.Text
         Call ClearTable()
@@ -35,7 +35,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub ComboBox3_Selectonchangecommitted(sender As Object, e As EventArgs) Handles ComboBox3.SelectionChangeCommitted
+    Private Sub ComboBox3_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles ComboBox3.SelectionChangeCommitted
         If CheckBox1.Checked Then selectedYear = ComboBox2.Text
         ' Only the chart is redrawn; the log is not reread.
         Call RefreshCfmdChart()
