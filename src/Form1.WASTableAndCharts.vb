@@ -387,29 +387,29 @@ Partial Public Class Form1
         ' must be cleared before a second call rebuilds them.
         Chart1.Series.Clear()
 
-        Dim dt As DataSet
+        Dim ds As DataSet
 
-        dt = BuildModeTotalsData()
-        Chart1.DataSource = dt
+        ds = BuildModeTotalsData()
+        Chart1.DataSource = ds
 
         ' chart has only one table
-        For i As Integer = 1 To dt.Tables(0).Columns.Count - 1
+        For i As Integer = 1 To ds.Tables(0).Columns.Count - 1
             'get series name
             '   Series.ColumnName The name of the Series.
-            Dim Series As String = dt.Tables(0).Columns(i).ColumnName
+            Dim strSeriesName As String = ds.Tables(0).Columns(i).ColumnName
             ' Column 0 holds the category, so series start at column 1 and each is named after its
             ' column. Those names are also what the legend shows.
-            Chart1.Series.Add(Series)
+            Chart1.Series.Add(strSeriesName)
 
             'set series chart type
             '  ChartType The type of Chart.
-            Chart1.Series(Series).ChartType = DataVisualization.Charting.SeriesChartType.StackedBar
+            Chart1.Series(strSeriesName).ChartType = DataVisualization.Charting.SeriesChartType.StackedBar
 
             'set x and y values
             '  XValueMember The values to represent the X axis.
-            Chart1.Series(Series).XValueMember = dt.Tables(0).Columns(0).ColumnName.ToString()
+            Chart1.Series(strSeriesName).XValueMember = ds.Tables(0).Columns(0).ColumnName
             '  YValueMembers The values to represent the Y axis.
-            Chart1.Series(Series).YValueMembers = Series
+            Chart1.Series(strSeriesName).YValueMembers = strSeriesName
         Next
 
         ' Binding runs only after every series has its X and Y members, so each series reads its
@@ -483,27 +483,27 @@ Partial Public Class Form1
         ' Cleared first for the same duplicate-name reason as in ShowModeChart.
         Chart2.Series.Clear()
 
-        Dim dt As DataSet
+        Dim ds As DataSet
 
-        dt = BuildBandTotalsData()
-        Chart2.DataSource = dt
+        ds = BuildBandTotalsData()
+        Chart2.DataSource = ds
 
         ' chart has only one table
-        For i As Integer = 1 To dt.Tables(0).Columns.Count - 1
+        For i As Integer = 1 To ds.Tables(0).Columns.Count - 1
             'get series name
             '   Series.ColumnName The name of the Series.
-            Dim Series As String = dt.Tables(0).Columns(i).ColumnName
-            Chart2.Series.Add(Series)
+            Dim strSeriesName As String = ds.Tables(0).Columns(i).ColumnName
+            Chart2.Series.Add(strSeriesName)
 
             'set series chart type
             '  ChartType The type of Chart.
-            Chart2.Series(Series).ChartType = DataVisualization.Charting.SeriesChartType.StackedBar
+            Chart2.Series(strSeriesName).ChartType = DataVisualization.Charting.SeriesChartType.StackedBar
 
             'set x and y values
             '  XValueMember The values to represent the X axis.
-            Chart2.Series(Series).XValueMember = dt.Tables(0).Columns(0).ColumnName.ToString()
+            Chart2.Series(strSeriesName).XValueMember = ds.Tables(0).Columns(0).ColumnName
             '  YValueMembers The values to represent the Y axis.
-            Chart2.Series(Series).YValueMembers = Series
+            Chart2.Series(strSeriesName).YValueMembers = strSeriesName
         Next
 
         ' Bound only after all series members are set, as in ShowModeChart.
