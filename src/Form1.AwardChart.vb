@@ -63,9 +63,8 @@ Partial Public Class Form1
         ' The loop starts at 1 because column 0 holds the band label used as the X value; each
         ' remaining column becomes one stacked series, so the three-column table always gives
         ' exactly two series.
-        Dim totCol As Integer = ds.Tables(0).Columns.Count - 1
-        For i = 1 To totCol
-            Dim strSeriesName = ds.Tables(0).Columns(i).ColumnName()
+        For i = 1 To ds.Tables(0).Columns.Count - 1
+            Dim strSeriesName = ds.Tables(0).Columns(i).ColumnName
 
             Chart3.Series.Add(strSeriesName)
             ' StackedColumn puts both series on one column per band, so its height is confirmed
@@ -74,7 +73,7 @@ Partial Public Class Form1
             Chart3.Series(strSeriesName).Label = ""
             ' Every series takes its X value from the first column, so all series share the band
             ' labels as categories.
-            Chart3.Series(strSeriesName).XValueMember = ds.Tables(0).Columns(0).ColumnName.ToString
+            Chart3.Series(strSeriesName).XValueMember = ds.Tables(0).Columns(0).ColumnName
             Chart3.Series(strSeriesName).YValueMembers = strSeriesName
         Next
 

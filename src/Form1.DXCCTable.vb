@@ -392,8 +392,6 @@ Partial Public Class Form1
         ' Without clearing the selection, a selected cell would draw in the selection colour
         ' instead of its own back colour, which would hide the highlight on that cell.
         dg.ClearSelection()
-        ' This only drops the local reference. DataGridView2 and its contents are unaffected.
-        dg = Nothing
 
     End Sub
 

@@ -49,7 +49,6 @@ Partial Public Class Form1
 
         ' The year comes from UTC, so around New Year it can differ by one from the local year.
         strThisYear = Date.UtcNow.ToString("yyyy")
-        strThisYear = Mid(strThisYear, 1, 4)
         selectedYear = strThisYear
 
         ' This sets ComboBox2 only for the checkbox's state at load.
